@@ -48,13 +48,24 @@ Partial Public Class Form1
     Friend WithEvents rb_Bins500 As RadioButton
 
 
-    Private Sub ToolStripButton_SavePlotAreaImage_Click(sender As Object, e As EventArgs)
+    '=======================================================================================
+    '  START
+    '=======================================================================================
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Module_SaveLoad.IVmode = True
+        Module_SaveLoad.SaveLoad_INI("")
+        Module_SaveLoad.EventsAreEnabled = True
+        Set_Props()
+        StartAudioReader()
+    End Sub
+
+    Private Sub ToolStripButton_SavePlotAreaImage_Click(sender As Object, e As EventArgs) Handles ToolStripButton_SavePlotAreaImage.Click
         Module_SaveLoad.SavePlotImage()
     End Sub
-    Private Sub ToolStripButton_Export_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton_Export_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Export.Click
         Module_SaveLoad.SaveHistogramFile(chk_ExportWithHeader.Checked, txt_DecimalSeparator.Text, txt_FieldSeparator.Text)
     End Sub
-    Private Sub ToolStripButton_Run_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton_Run_CheckedChanged(sender As Object, e As EventArgs) Handles ToolStripButton_Run.CheckedChanged
         If ToolStripButton_Run.Checked Then
             AudioIn.Enabled = True
         Else
@@ -71,7 +82,7 @@ Partial Public Class Form1
         ToolStripButton_Run.Checked = True
         GroupBox_SpectrumData.Focus()
     End Sub
-    Private Sub ToolStripButton_ViewPulses_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton_ViewPulses_Click(sender As Object, e As EventArgs) Handles ToolStripButton_ViewPulses.Click
         If Form2.Visible Then
             Form2.Visible = False
         Else
@@ -94,7 +105,7 @@ Partial Public Class Form1
     Private Sub btn_Reference2_CheckedChanged(Sender As Object, e As EventArgs) Handles btn_Reference2.CheckedChanged
         Spectrometer.Reference2 = btn_Reference2.Checked
     End Sub
-    Private Sub btn_Reference3_CheckedChanged(Sender As Object, e As EventArgs)
+    Private Sub btn_Reference3_CheckedChanged(Sender As Object, e As EventArgs) Handles btn_Reference3.CheckedChanged
         Spectrometer.Reference3 = btn_Reference3.Checked
     End Sub
     '=======================================================================================
@@ -113,7 +124,7 @@ Partial Public Class Form1
         ' with the new ones.
         AllBinsToZero()
     End Sub
-    Private Sub txt_InputDevice_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txt_InputDevice_TextChanged(sender As Object, e As EventArgs) Handles txt_InputDevice.TextChanged
         If Not Module_SaveLoad.EventsAreEnabled Then Return
         Dim InputCount As Int32 = WaveLib.WaveInRecorder.DeviceCount
         ' An index past the last device is pulled back to the last one. With no devices this
@@ -126,7 +137,7 @@ Partial Public Class Form1
         Module_SaveLoad.Save_INI("")
     End Sub
 
-    Private Sub rb_48000_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rb_48000_CheckedChanged(sender As Object, e As EventArgs) Handles rb_48000.CheckedChanged
         If Not Module_SaveLoad.EventsAreEnabled Then Return
         ' CheckedChanged fires for both the button losing the check and the one gaining it. Acting
         ' only on the checked one restarts audio once per change.
@@ -135,7 +146,7 @@ Partial Public Class Form1
         StartAudioReader()
         Module_SaveLoad.Save_INI("")
     End Sub
-    Private Sub rb_96000_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rb_96000_CheckedChanged(sender As Object, e As EventArgs) Handles rb_96000.CheckedChanged
         If Not Module_SaveLoad.EventsAreEnabled Then Return
         If Not rb_96000.Checked Then Return
         Set_Props()
@@ -143,33 +154,33 @@ Partial Public Class Form1
         Module_SaveLoad.Save_INI("")
     End Sub
 
-    Private Sub rb_144000_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rb_144000_CheckedChanged(sender As Object, e As EventArgs) Handles rb_144000.CheckedChanged
         If Not Module_SaveLoad.EventsAreEnabled Then Return
         If Not rb_144000.Checked Then Return
         Set_Props()
         StartAudioReader()
         Module_SaveLoad.Save_INI("")
     End Sub
-    Private Sub rb_192000_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rb_192000_CheckedChanged(sender As Object, e As EventArgs) Handles rb_192000.CheckedChanged
         If Not Module_SaveLoad.EventsAreEnabled Then Return
         If Not rb_192000.Checked Then Return
         Set_Props()
         StartAudioReader()
         Module_SaveLoad.Save_INI("")
     End Sub
-    Private Sub rb_Bins500_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rb_Bins500_CheckedChanged(sender As Object, e As EventArgs) Handles rb_Bins500.CheckedChanged
         ' This has no Checked test, so it runs for both the cleared and the newly checked button.
         ' The histogram is then reset twice.
         If Not Module_SaveLoad.EventsAreEnabled Then Return
         Set_Props()
         AllBinsToZero()
     End Sub
-    Private Sub rb_Bins1000_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rb_Bins1000_CheckedChanged(sender As Object, e As EventArgs) Handles rb_Bins1000.CheckedChanged
         If Not Module_SaveLoad.EventsAreEnabled Then Return
         Set_Props()
         AllBinsToZero()
     End Sub
-    Private Sub rb_Bins1500_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rb_Bins1500_CheckedChanged(sender As Object, e As EventArgs) Handles rb_Bins1500.CheckedChanged
         If Not Module_SaveLoad.EventsAreEnabled Then Return
         Set_Props()
         AllBinsToZero()
@@ -312,7 +323,7 @@ Partial Public Class Form1
     '=======================================================================================
     '  TIMER 1 SECOND 
     '=======================================================================================
-    Private Sub Timer1Sec_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1Sec_Tick(sender As Object, e As EventArgs) Handles Timer1Sec.Tick
         ' A selection of 0 still calls through, so the label is cleared.
         If Spectrometer.SelectedBin >= 0 Then ShowSelectedBinData()
         If ToolStripButton_Run.Checked Then
