@@ -24,7 +24,7 @@ Public Class Form2
             If pulse.Length > 1 Then
                 Dim pts(pulse.Length - 1) As PointF
                 For i As Int32 = 0 To pulse.Length - 1
-                    pts(i) = New PointF(CSng(i * w / 200), h - CSng(pulse(i) / 32768 * h))
+                    pts(i) = New PointF(CSng(i * w / (cAudioIn.SCOPE_LENGTH - 1)), h - CSng(pulse(i) / 32768 * h))
                 Next
                 g.DrawLines(Pens.LimeGreen, pts)
             End If

@@ -20,8 +20,8 @@ Public Class cAudioIn
     Friend PeakMeter As Single                  ' highest sample since the form cleared it
     Friend NoiseMeter As Single                 ' mean absolute sample of the last buffer
 
-    Friend ScopeSamples As Int16() = {}         ' the last pulse, for Form2
-    Private Const SCOPE_LENGTH As Int32 = 200
+    Friend ScopeSamples As Int16() = {}         ' the last pulse from its start, for Form2
+    Friend Const SCOPE_LENGTH As Int32 = 48
 
     Private Recorder As WaveLib.WaveInRecorder
     Private InPulse As Boolean
@@ -78,15 +78,17 @@ Public Class cAudioIn
     Private Sub FindPulse(ByVal s As Int32, ByVal trigger As Single, ByVal deadSamples As Int64)
         Dim above As Boolean = s > trigger
         SinceStart += 1
+        If Pulse.Count > 0 AndAlso Pulse.Count < SCOPE_LENGTH Then
+            Pulse.Add(CShort(Math.Min(s, 32767)))
+            If Pulse.Count = SCOPE_LENGTH Then ScopeSamples = Pulse.ToArray
+        End If
         If InPulse Then
             If s > PulseMax Then PulseMax = s
-            If Pulse.Count < SCOPE_LENGTH Then Pulse.Add(CShort(Math.Max(Math.Min(s, 32767), -32768)))
             If Not above Then
                 InPulse = False
                 Bins(CInt(PulseMax * AudioGain)) += 1
                 TotalPulses += 1
                 Counter += 1
-                ScopeSamples = Pulse.ToArray
             End If
         ElseIf above AndAlso Not WasAbove AndAlso SinceStart >= deadSamples Then
             InPulse = True

@@ -98,6 +98,7 @@ Public Class cSpectrometer
             g.Clear(Color.White)
             DrawGrid(g, w, h)
             If BackgroundUse Then DrawCurve(g, bgs, peak, h, BGGraph_Color, BGGraph_Width)
+            DrawCurve(g, spe, peak, h, Color.Black, 1)
             Dim refOn As Boolean() = {False, Reference1, Reference2, Reference3}
             For r As Int32 = 1 To 3
                 If refOn(r) AndAlso LoadReference(r) Then
@@ -108,7 +109,6 @@ Public Class cSpectrometer
                     DrawCurve(g, Refs(r).Spe, If(mRefRawimport, peak, refPeak), h, Refs(r).GraphColor, 1)
                 End If
             Next
-            DrawCurve(g, spe, peak, h, Color.Black, 1)
             If SelectedBin > 0 Then
                 g.DrawLine(Pens.OrangeRed, BinToX(SelectedBin), 0, BinToX(SelectedBin), h)
             End If
