@@ -31,6 +31,11 @@ Module Module_Main
                 g.DrawLine(Pens.Red, 0, y, w, y)
             End If
         End Using
+        ShowImage(pbox, bmp)
+    End Sub
+
+    ''' <summary>Puts a new picture into a PictureBox and frees the one it replaces.</summary>
+    Friend Sub ShowImage(ByVal pbox As PictureBox, ByVal bmp As Bitmap)
         Dim old As Image = pbox.Image
         pbox.Image = bmp
         If old IsNot Nothing Then old.Dispose()

@@ -56,10 +56,6 @@ Public Class AcquisitionTests
         Assert.Equal(0, AudioIn.TotalPulses)            ' the polarity change clears the histogram
         Feed(Pulses(-8000))
         Assert.Equal(1, AudioIn.Bins(320))
-
-        f.btn_NegPulses.PerformClick()
-        f.tk_TriggerLevel.Value = 20 : f.tk_DeadTime.Value = 80
-        Handler(f, "tk_DeadTime_Scroll")
     End Sub
 
     <Theory>
@@ -155,7 +151,6 @@ Public Class AcquisitionTests
             Handler(f, "Timer100mS_Tick")
             Assert.Equal(AudioIn.VuMeter / 65.53F, view.ReadSingle(4))
         End Using
-        f.txt_SlotCounter.Text = "0"
     End Sub
 
     <Fact>
@@ -169,7 +164,6 @@ Public Class AcquisitionTests
         Assert.Equal(0, AudioIn.TotalPulses)
         Feed(Pulses(8000))
         Assert.Equal(1, AudioIn.Bins(160))
-        f.rb_Bins1000.Checked = True
     End Sub
 
 End Class

@@ -54,7 +54,6 @@ Public Class SettingsTests
         Assert.Equal(2, Spectrometer.Extra_Division)
         Load(IO.Path.Combine(Temp, "no such folder", "x.ini"))
         Assert.Equal(3, f.tk_Filter.Value)
-        f.tk_Filter.Value = 0
     End Sub
 
     <Fact>
@@ -84,8 +83,6 @@ Public Class SettingsTests
             Assert.Equal(Color.FromArgb(140, 80, 0), Spectrometer.Refs(1).GraphColor)
             Assert.Equal(3, Spectrometer.BGGraph_Width)
         End Using
-        Spectrometer.Extra_Division = 2 : Spectrometer.BGGraph_Width = 1 : Spectrometer.BGGraph_Color = Color.Red
-        Spectrometer.mRefRawimport = False : Spectrometer.Refs(1).GraphColor = Color.Blue
     End Sub
 
     <Fact>
@@ -109,7 +106,6 @@ Public Class SettingsTests
         Using png As Image = Image.FromFile(IO.Directory.GetFiles(DocsDir, "*.png").Single)
             Assert.Equal(f.PBox_Spectrum.ClientSize, png.Size)
         End Using
-        DocsDir = "Docs" : f.txt_DecimalSeparator.Text = "."
     End Sub
 
 End Class

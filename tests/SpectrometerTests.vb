@@ -2,7 +2,7 @@ Public Class SpectrometerTests
 
     Private Shared Function Drawn() As Bitmap
         Spectrometer.Draw()
-        Return New Bitmap(App().PBox_Spectrum.Image)
+        Return New Bitmap(Global.SolriVan.My.MyProject.Forms.Form1.PBox_Spectrum.Image)
     End Function
     Private Shared Function TopOf(ByVal bmp As Bitmap, ByVal Bin As Int32, ByVal c As Color) As Int32
         Dim x As Int32 = CInt(Math.Floor(Spectrometer.BinToX(Bin)))
@@ -35,8 +35,6 @@ Public Class SpectrometerTests
         Handler(f, "tk_Filter_Scroll")
         bmp = Drawn()
         Assert.True(TopOf(bmp, 300, Color.Black) > TopOf(bmp, 610, Color.Black))
-        f.tk_Filter.Value = 0
-        Handler(f, "tk_Filter_Scroll")
 
         ClearBins()
         bmp = Drawn()
@@ -46,7 +44,6 @@ Public Class SpectrometerTests
         Spectrometer.Extra_Division = 4
         bmp = Drawn()
         Assert.Equal(40, extra())
-        Spectrometer.Extra_Division = 2
     End Sub
 
     <Fact>
@@ -62,8 +59,6 @@ Public Class SpectrometerTests
         Assert.Contains("Energy=" & 222.0.ToString("0.0 KeV"), f.StatusLabel2.Text)
         Assert.Equal("60 KeV", f.lbl_TrigLevel_KeV.Text)
         Assert.Equal("Pulses - full scale 2886 KeV", Global.SolriVan.My.MyProject.Forms.Form2.Text)
-        f.tk_TrimLeft.Value = 0 : f.tk_TrimRight.Value = 0
-        Handler(f, "tk_TrimRight_Scroll")
     End Sub
 
     <Fact>
@@ -106,7 +101,6 @@ Public Class SpectrometerTests
         Dim thin As Int32 = CountColor(bmp, Spectrometer.BGGraph_Color)
         Spectrometer.BGGraph_Width = 3
         Assert.True(CountColor(Drawn(), Spectrometer.BGGraph_Color) > thin)
-        Spectrometer.BGGraph_Width = 1
         f.btn_UseBkg.PerformClick()
     End Sub
 
@@ -120,7 +114,7 @@ Public Class SpectrometerTests
         AudioIn.Bins(400) = 5
         IO.File.Copy(Module_SaveLoad.SaveHistogramFile(True, ",", ";"), IO.Path.Combine(ExtraDir, "Reference1.txt"), True)
         IO.File.Delete(IO.Path.Combine(ExtraDir, "Reference2.txt"))
-        ClearBins()
+        f.ToolStripButton_StartMeasure.PerformClick()
         AudioIn.Bins(200) = 10
 
         f.btn_Reference1.PerformClick()
@@ -132,10 +126,8 @@ Public Class SpectrometerTests
         Spectrometer.mRefRawimport = True               ' 5 counts against a peak of 10: half height
         Assert.InRange(TopOf(Drawn(), 400, refColor), bmp.Height \ 2 - 10, bmp.Height \ 2 + 10)
 
-        Spectrometer.mRefRawimport = False
         f.btn_Reference1.PerformClick()
         f.btn_Reference2.PerformClick()
-        ExtraDir = "Extra"
     End Sub
 
 End Class

@@ -16,8 +16,12 @@ Public Class StartAndPulseViewTests
         Environment.SetEnvironmentVariable("WAVELIB_DEVICES", WriteWav("pulses.wav", second, 48000))
         Assert.True(AudioIn.RecordStart())
         f.ToolStripButton_StartMeasure.PerformClick()
-        Threading.Thread.Sleep(1000)
+        f.Pbox1.Image = Nothing
+        Pump(1200)
         StopRecorder()
+        Assert.Equal(TotalSeconds.ToString, f.lbl_TotalSeconds.Text)
+        Assert.True(TotalSeconds >= 1)
+        Assert.NotNull(f.Pbox1.Image)
         Assert.InRange(AudioIn.TotalPulses, 30, 60)
         Assert.Equal(AudioIn.TotalPulses, AudioIn.Bins(320))
         Environment.SetEnvironmentVariable("WAVELIB_DEVICES", devices)
@@ -32,11 +36,11 @@ Public Class StartAndPulseViewTests
         Dim view As Form2 = Global.SolriVan.My.MyProject.Forms.Form2
         Assert.True(view.Visible)
         Feed(Pulses(16000))
-        view.DrawPulse()
+        Pump(300)
         Assert.True(CountColor(view.PBox_Pulse.Image, Color.LimeGreen) > 0)
         Assert.True(CountColor(view.PBox_Pulse.Image, Color.Red) > 0)
         f.ToolStripButton_StartMeasure.PerformClick()  ' clears the view
-        view.DrawPulse()
+        Pump(300)
         Assert.Equal(0, CountColor(view.PBox_Pulse.Image, Color.LimeGreen))
 
         f.ToolStripButton_ViewPulses.PerformClick()

@@ -7,6 +7,7 @@
 Friend Module TestApp
 
     Friend ReadOnly Temp As String = IO.Path.Combine(IO.Path.GetTempPath, "SolriVanTests")
+    Private ReadOnly Defaults As String = IO.Path.Combine(Temp, "defaults.ini")
     Private mForm As Form1
 
     Friend Function App() As Form1
@@ -16,6 +17,13 @@ Friend Module TestApp
             IO.File.Delete(IO.Path.Combine(Application.StartupPath, "SolriVan.ini"))
             mForm = Global.SolriVan.My.MyProject.Forms.Form1
             mForm.Show()
+            Module_SaveLoad.Save_INI(Defaults)
+        Else                                            ' each test starts from the defaults
+            Module_SaveLoad.EventsAreEnabled = False
+            Module_SaveLoad.IVmode = True
+            Module_SaveLoad.SaveLoad_INI(Defaults)
+            Module_SaveLoad.EventsAreEnabled = True
+            Handler(mForm, "tk_TriggerLevel_Scroll")
         End If
         Return mForm
     End Function
@@ -26,6 +34,14 @@ Friend Module TestApp
         AudioIn.InputDevice = -1
         AudioIn.RecordStart()
         AudioIn.InputDevice = device
+    End Sub
+
+    ''' <summary>Lets the program's own timers tick for a while.</summary>
+    Friend Sub Pump(ByVal Milliseconds As Int32)
+        Dim clock As Diagnostics.Stopwatch = Diagnostics.Stopwatch.StartNew
+        While clock.ElapsedMilliseconds < Milliseconds
+            Application.DoEvents()
+        End While
     End Sub
 
     Friend Function WriteWav(ByVal Name As String, ByVal Samples As Int16(), ByVal Rate As Int32) As String
