@@ -167,6 +167,10 @@ Public Class cSpectrometer
     Private Function LoadReference(ByVal r As Int32) As Boolean
         Dim file As String = IO.Path.Combine(Application.StartupPath, ExtraDir, "Reference" & r & ".txt")
         If Not IO.File.Exists(file) Then Return False
+        ' Read again only when the file has changed.
+        If Refs(r).File = file AndAlso Refs(r).DateTime = IO.File.GetLastWriteTime(file) Then Return True
+        Refs(r).File = file
+        Refs(r).DateTime = IO.File.GetLastWriteTime(file)
         Array.Clear(Refs(r).Spe, 0, Refs(r).Spe.Length)
         For Each line As String In IO.File.ReadAllLines(file)
             Dim m As Text.RegularExpressions.MatchCollection = Text.RegularExpressions.Regex.Matches(line, "\d+")
