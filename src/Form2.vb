@@ -29,9 +29,7 @@ Public Class Form2
                 g.DrawLines(Pens.LimeGreen, pts)
             End If
         End Using
-        Dim old As Image = PBox_Pulse.Image
-        PBox_Pulse.Image = bmp
-        If old IsNot Nothing Then old.Dispose()
+        ShowImage(PBox_Pulse, bmp)
     End Sub
 
     Private Sub Form2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load

@@ -78,15 +78,12 @@ Public Class cSpectrometer
         Dim bgScale As Single = 0
         If BackgroundUse AndAlso BG.RT > 0 Then bgScale = CSng(TotalSeconds / BG.RT)
 
-        Dim spe(mLastBinIndex) As Single
-        For i As Int32 = 0 To mLastBinIndex
-            spe(i) = AudioIn.Bins(i) - BG.Spe(i) * bgScale
-        Next
-        spe = Smooth(spe)
-        Dim bgs(mLastBinIndex) As Single
+        Dim spe(mLastBinIndex) As Single, bgs(mLastBinIndex) As Single
         For i As Int32 = 0 To mLastBinIndex
             bgs(i) = BG.Spe(i) * bgScale
+            spe(i) = AudioIn.Bins(i) - bgs(i)
         Next
+        spe = Smooth(spe)
         bgs = Smooth(bgs)
         Dim peak As Single = 1
         For i As Int32 = 1 To mLastBinIndex
@@ -113,9 +110,7 @@ Public Class cSpectrometer
                 g.DrawLine(Pens.OrangeRed, BinToX(SelectedBin), 0, BinToX(SelectedBin), h)
             End If
         End Using
-        Dim old As Image = pbox.Image
-        pbox.Image = bmp
-        If old IsNot Nothing Then old.Dispose()
+        ShowImage(pbox, bmp)
     End Sub
 
     Private Function Smooth(ByVal v As Single()) As Single()
