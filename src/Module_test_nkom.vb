@@ -18,12 +18,12 @@ Module Module_test_nkom
         Return DateTime.Now.ToString(Slice(m.Value, 1, -2, 1))
     End Function
     ''' <summary>
-    ''' Mid is 1-based and takes s.Length - b - e characters; for "abcd", b=1, e=-2 that is
-    ''' Mid("abcd",1,5), which stops at the end and gives "abcd".
+    ''' The characters from index b (0-based) to index e counted from the end (-1 = the last);
+    ''' for "abcd", b=1, e=-2 that is Mid("abcd",2,2), "bc".
     ''' </summary>
     Public Function Slice(ByVal s As String, ByVal b As Integer, Optional ByVal e As Integer = -1, Optional ByVal h As Integer = 1) As String
         If h = 1 Then
-            Return (Mid(s, b, s.Length - b - e))
+            Return (Mid(s, b + 1, s.Length + e - b + 1))
         End If
         Return ""
     End Function
