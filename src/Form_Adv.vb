@@ -54,7 +54,6 @@ Public Class Form_Adv
     End Sub
 
     Private Sub txt_Adv_INI_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_Adv_INI.Leave
-        Dim txt As String = txt_Adv_INI.Text
         IVmode = True
         SaveLoad_INI("-", txt_Adv_INI.Text)
     End Sub
