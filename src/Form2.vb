@@ -18,7 +18,7 @@ Public Class Form2
         Dim bmp As New Bitmap(w, h)
         Using g As Graphics = Graphics.FromImage(bmp)
             g.Clear(Color.Black)
-            Dim trigger As Single = h - AudioIn.TriggerLevel_mV * 32.768F / 32768 * h
+            Dim trigger As Single = h - AudioIn.TriggerSample / 32768 * h
             g.DrawLine(Pens.Red, 0, trigger, w, trigger)
             Dim pulse As Int16() = AudioIn.ScopeSamples
             If pulse.Length > 1 Then

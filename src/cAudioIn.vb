@@ -44,6 +44,11 @@ Public Class cAudioIn
         End Try
     End Function
 
+    ''' <summary>The trigger level as a sample value: 1000 mV is full scale, 32768.</summary>
+    Friend Function TriggerSample() As Single
+        Return TriggerLevel_mV * 32.768F
+    End Function
+
     Friend Sub Scope_Clear()
         ScopeSamples = New Int16() {}
     End Sub
@@ -52,7 +57,7 @@ Public Class cAudioIn
     '  ONE BUFFER OF SAMPLES
     '=======================================================================================
     Friend Sub ProcessSamples(ByVal Samples As Int16(), ByVal Count As Int32)
-        Dim trigger As Single = TriggerLevel_mV * 32.768F
+        Dim trigger As Single = TriggerSample()
         Dim deadSamples As Int64 = CLng(DeadTime_uS * SamplesPerSec / 1000000.0F)
         Dim min As Int32 = Int32.MaxValue, max As Int32 = Int32.MinValue
         Dim noise As Int64 = 0

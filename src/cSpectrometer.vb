@@ -44,7 +44,7 @@ Public Class cSpectrometer
         Return TrimLeft + Bin * 2000.0F / NumBins * (1 + TrimRight / 100.0F)
     End Function
     Friend Function GetMinEnergy() As Single
-        Return BinToEnergy(AudioIn.TriggerLevel_mV * 32.768F * AudioIn.AudioGain)
+        Return BinToEnergy(AudioIn.TriggerSample * AudioIn.AudioGain)
     End Function
     Private Function PlotWidth() As Single
         Return Math.Max(Form1.PBox_Spectrum.ClientSize.Width, 1)
